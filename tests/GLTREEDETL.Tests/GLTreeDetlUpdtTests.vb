@@ -1,0 +1,111 @@
+'The jobs of the account form, run through the form as the start opens it, against the MariaDB of App.config.
+'Branch 9 and the heads of account 91xx belong to the tests and are laid anew before each test.
+Public Class GLTreeDetlUpdtTests
+    Implements IDisposable
+
+    Private ReadOnly forms As New List(Of Form)
+
+    Public Sub New()
+        For Each query In {"delete from glaccts where brancode=9 or ctrlcode like '91%'",
+                         "delete from glcontrols where ctrlcode like '91%'",
+                         "insert into glcontrols(ctrlcode,ctrldesc,iscancel) values ('9101','TEST ASSETS',0),('9102','TEST EXPENSES',0),('9103','OLD HEAD',1)",
+                         "insert into glaccts(brancode,acctcode,acctdesc,ctrlcode,address,telno,mobile,email,ntnno,strno,srbno,cnicno,contpers,townname,acctgroup,accttype,iscancel,islocked,inactive,entruser,entrdate) " &
+                         "values (9,'91010001','TEST CASH','9101','1 Main St','021-1','0300-1','cash@test','N1','S1','R1','C1','ALI','KARACHI','ASSETS','CASH',0,0,0,'CLERK','20261201 10:00')"}
+            Sql(query)
+        Next
+    End Sub
+
+    Private Sub Sql(ByVal query As String)
+        Assert.Equal("", exec_sql("MYSQL", Configuration.ConfigurationManager.AppSettings("dsnCompStr"), query))
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each frm In forms
+            Answering(AddressOf frm.Dispose)
+        Next
+    End Sub
+
+    'opens the form as Sub Main does, with the session's access string
+    Private Function Open(ByVal acct As String, Optional ByVal access As String = "1111") As GLTreeDetlUpdt
+        Dim frm As GLTreeDetlUpdt = StartForm({"9", acct})
+        sAccess = access
+        forms.Add(frm)
+        frm.Show()
+        frm.Activate()
+        Assert.True(Pump(Function() Form.ActiveForm Is frm))
+        Return frm
+    End Function
+
+    Private Function Row(ByVal acct As String) As DataRow
+        Return getdata(dsnCompType, dsnCompStr, "select * from glaccts where brancode=9").Rows.Cast(Of DataRow).FirstOrDefault(Function(r) r("acctcode") = acct)
+    End Function
+
+    Private Function Pump(ByVal done As Func(Of Boolean)) As Boolean
+        Dim until As Date = Now.AddSeconds(5)
+        Do Until done() OrElse Now > until
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Return done()
+    End Function
+
+    'runs act while a timer answers the window named dialog (Mono's message box by default) with answer,
+    'once it is the active window; returns the message box's text
+    Private Function Answering(ByVal act As Action, Optional ByVal answer As Action(Of Form) = Nothing, Optional ByVal dialog As String = "MessageBoxForm") As String
+        Dim text As String = Nothing
+        Using tmr As New Timer With {.Interval = 200}
+            AddHandler tmr.Tick, Sub()
+                                     For Each f As Form In Application.OpenForms
+                                         If (f.GetType.Name = dialog OrElse f.Name = dialog) AndAlso f.Visible AndAlso Form.ActiveForm Is f Then
+                                             Dim fld As FieldInfo = f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                             text = If(fld Is Nothing, f.Text, fld.GetValue(f))
+                                             If answer Is Nothing Then f.Close() Else answer(f)
+                                             Exit For
+                                         End If
+                                     Next
+                                 End Sub
+            tmr.Start()
+            act()
+        End Using
+        Return text
+    End Function
+
+    <Fact>
+    Public Sub Job1And2_OpensExistingAccountWithItsFields()
+        Dim frm = Open("91010001")
+        Assert.Equal("Chart of Accounts @ DEMO COMPANY (ADMIN) Rel.2026.12", frm.Text)
+        Assert.Equal("9101", frm.ctrlcode.Text)
+        Assert.Equal("TEST ASSETS", frm.ctrldesc.Text)
+        Assert.Equal("TEST CASH", frm.acctdesc.Text)
+        Assert.Equal("1 Main St|021-1|0300-1|cash@test|N1|S1|R1|C1|ALI|KARACHI",
+                     String.Join("|", {frm.address.Text, frm.telno.Text, frm.mobile.Text, frm.email.Text, frm.ntnno.Text, frm.strno.Text, frm.srbno.Text, frm.cnicno.Text, frm.contpers.Text, frm.townname.Text}))
+        Assert.Equal("ASSETS", frm.acctgroup.Text)
+        Assert.Equal("CASH", frm.accttype.Text)
+        Assert.Equal("CLERK", frm.entruser.Text)
+        Assert.Equal("20261201 10:00", frm.entrdate.Text)
+        Assert.False(frm.isCancel.Visible)
+        Assert.True(frm.cmdEdt.Enabled)
+        Assert.False(frm.cmdSav.Enabled)
+        Assert.True(frm.acctdesc.ReadOnly)
+    End Sub
+
+    <Fact>
+    Public Sub Job2_AccessStringAndCancelledFlag()
+        Assert.False(Open("91010001", "1011").cmdEdt.Enabled)
+        Sql("update glaccts set iscancel=1,islocked=1 where brancode=9")
+        Dim frm = Open("91010001")
+        Assert.True(frm.isCancel.Visible)
+        Assert.True(frm.islocked.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub Job4_NewOpensInAddMode()
+        Dim frm = Open("**NEW**")
+        Assert.Equal("ASSETS", frm.acctgroup.Text)
+        Assert.Equal("OTHERS", frm.accttype.Text)
+        Assert.False(frm.ctrlcode.ReadOnly)
+        Assert.False(frm.acctdesc.ReadOnly)
+        Assert.True(frm.cmdSav.Enabled)
+        Assert.False(frm.cmdEdt.Enabled)
+    End Sub
+End Class
