@@ -294,7 +294,7 @@ Public Class GLTreeDetlUpdt
         Call ActiForm()
     End Sub
     Private Sub cmdsav_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSav.Click
-        If Trim(acctcode.Text) = "**NEW**" Or Len(Trim(acctcode.Text)) <= 0 And Len(Trim(ctrlcode.Text)) > 0 Then
+        If (Trim(acctcode.Text) = "**NEW**" Or Len(Trim(acctcode.Text)) <= 0) And Len(Trim(ctrlcode.Text)) > 0 Then
             Dim oldCode As String = Trim(ctrlcode.Text) & "0000"
 
             mQuery = "select max(acctcode) as acctcode from glaccts where ctrlcode='" & Replace(Trim(ctrlcode.Text), "'", "''") & "' "

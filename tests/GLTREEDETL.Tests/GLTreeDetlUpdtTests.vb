@@ -108,4 +108,124 @@ Public Class GLTreeDetlUpdtTests
         Assert.True(frm.cmdSav.Enabled)
         Assert.False(frm.cmdEdt.Enabled)
     End Sub
+
+    <Fact>
+    Public Sub Job3_EditAndSave()
+        Dim frm = Open("91010001")
+        frm.cmdEdt.PerformClick()
+        Assert.True(frm.ctrlcode.ReadOnly)
+        frm.acctdesc.Text = "PETTY CASH"
+        frm.address.Text = "2 New St"
+        frm.accttype.Text = "BANK"
+        frm.cmdSav.PerformClick()
+        Assert.True(Pump(Function() frm.IsDisposed))
+        Dim r = Row("91010001")
+        Assert.Equal("PETTY CASH|2 New St|BANK|ADMIN", String.Join("|", r("acctdesc"), r("address"), r("accttype"), r("updtuser")))
+        Assert.IsType(Of Date)(r("updtdate"))
+    End Sub
+
+    <Fact>
+    Public Sub Job3_SaveRefusesEmptyOrDuplicateName()
+        Sql("insert into glaccts(brancode,acctcode,acctdesc,ctrlcode) values (9,'91010002','TEST BANK','9101')")
+        Dim frm = Open("91010001")
+        frm.cmdEdt.PerformClick()
+        frm.acctdesc.Text = " "
+        Assert.Equal("Descripton Not properly entered!", Answering(AddressOf frm.cmdSav.PerformClick))
+        frm.acctdesc.Text = "TEST BANK"
+        Assert.Contains("already exist with another Code", Answering(AddressOf frm.cmdSav.PerformClick))
+        Assert.False(frm.IsDisposed)
+        Assert.Equal("TEST CASH", Row("91010001")("acctdesc"))
+    End Sub
+
+    <Fact>
+    Public Sub Job3_UndoAndCloseLeaveTheRow()
+        For Each button As Func(Of GLTreeDetlUpdt, ToolStripItem) In {Function(f As GLTreeDetlUpdt) f.cmdRev, Function(f As GLTreeDetlUpdt) f.cmdExt}
+            Dim frm = Open("91010001")
+            frm.cmdEdt.PerformClick()
+            frm.acctdesc.Text = "CHANGED"
+            button(frm).PerformClick()
+            Assert.True(Pump(Function() frm.IsDisposed))
+        Next
+        Assert.Equal("TEST CASH", Row("91010001")("acctdesc"))
+    End Sub
+
+    <Fact>
+    Public Sub Job4_AddGivesTheNextCodeUnderTheHead()
+        For Each acct In {"**NEW**", ""}
+            Dim frm = Open(acct)
+            frm.ctrlcode.Text = "9101"
+            frm.acctdesc.Text = "TEST SAFE " & acct
+            frm.telno.Text = "021-9"
+            frm.cmdSav.PerformClick()
+            Assert.True(Pump(Function() frm.IsDisposed))
+        Next
+        Dim r = Row("91010002")
+        Assert.Equal("TEST SAFE **NEW**|9101|021-9|ASSETS|OTHERS|ADMIN", String.Join("|", r("acctdesc"), r("ctrlcode"), r("telno"), r("acctgroup"), r("accttype"), r("entruser")))
+        Assert.StartsWith(Format(Now, "yyyyMMdd"), r("entrdate"))
+        Assert.Equal("TEST SAFE ", Row("91010003")("acctdesc"))
+    End Sub
+
+    <Fact>
+    Public Sub Job4_SaveWithoutHeadWarnsAndTheHeadGivenThenSetsTheCode()
+        Dim frm = Open("**NEW**")
+        frm.acctdesc.Text = "TEST RENT"
+        Assert.Equal("Head of Account Not properly entered!", Answering(AddressOf frm.cmdSav.PerformClick))
+        Assert.Equal(1, getdata(dsnCompType, dsnCompStr, "select * from glaccts where brancode=9").Rows.Count)
+        frm.ctrlcode.Text = "9102"
+        frm.cmdSav.PerformClick()
+        Assert.Equal("TEST RENT", Row("91020001")("acctdesc"))
+    End Sub
+
+    <Fact>
+    Public Sub Job7_InactiveStampsAndClears()
+        Dim frm = Open("91010001")
+        frm.cmdEdt.PerformClick()
+        frm.Inactive.Checked = True
+        Dim stamp As String = frm.inactdate.Text
+        Assert.Equal("ADMIN", frm.inactuser.Text)
+        frm.cmdSav.PerformClick()
+        Dim r = Row("91010001")
+        Assert.Equal("1|ADMIN|" & stamp, String.Join("|", r("inactive"), r("inactuser"), r("inactdate")))
+        frm = Open("91010001")
+        Assert.True(frm.Inactive.Checked)
+        frm.cmdEdt.PerformClick()
+        frm.Inactive.Checked = False
+        frm.cmdSav.PerformClick()
+        r = Row("91010001")
+        Assert.Equal(0, r("inactive"))
+        Assert.True(IsDBNull(r("inactuser")) And IsDBNull(r("inactdate")))
+    End Sub
+
+    <Fact>
+    Public Sub Job8_EnterMovesToTheNextField()
+        'Enter goes through the form's ProcessCmdKey only in a message loop of its own, so the form runs modal here
+        Dim frm As GLTreeDetlUpdt = StartForm({"9", "**NEW**"})
+        forms.Add(frm)
+        Dim sent As Boolean, moved As Boolean
+        Using tmr As New Timer With {.Interval = 300}
+            AddHandler tmr.Tick, Sub()
+                                     If Form.ActiveForm IsNot frm Then Return
+                                     If Not sent Then
+                                         frm.acctdesc.Focus()
+                                         SendKeys.Send("{ENTER}")
+                                         sent = True
+                                     Else
+                                         moved = frm.ActiveControl Is frm.acctgroup
+                                         frm.Close()
+                                     End If
+                                 End Sub
+            tmr.Start()
+            frm.ShowDialog()
+        End Using
+        Assert.True(moved)
+    End Sub
+
+    <Fact>
+    Public Sub Job9_ListsHoldTheDefaultsAndSavedValues()
+        Sql("update glaccts set acctgroup='TEST GROUP',accttype='TEST TYPE' where brancode=9")
+        Dim frm = Open("91010001")
+        Assert.Equal("TEST GROUP", frm.acctgroup.Text)
+        Assert.Equal("TEST TYPE", frm.accttype.Text)
+        Assert.True(frm.acctgroup.FindStringExact("ASSETS") >= 0 And frm.accttype.FindStringExact("OTHERS") >= 0)
+    End Sub
 End Class
