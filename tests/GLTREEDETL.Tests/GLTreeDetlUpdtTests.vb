@@ -49,6 +49,11 @@ Public Class GLTreeDetlUpdtTests
         Return done()
     End Function
 
+    'raises a key as the control's KeyDown sees it: Mono's SendKeys sends F2 and Esc as other keys
+    Private Sub Press(ByVal ctl As Control, ByVal key As Keys)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctl, {New KeyEventArgs(key)})
+    End Sub
+
     'runs act while a timer answers the window named dialog (Mono's message box by default) with answer,
     'once it is the active window; returns the message box's text
     Private Function Answering(ByVal act As Action, Optional ByVal answer As Action(Of Form) = Nothing, Optional ByVal dialog As String = "MessageBoxForm") As String
@@ -174,6 +179,37 @@ Public Class GLTreeDetlUpdtTests
         frm.ctrlcode.Text = "9102"
         frm.cmdSav.PerformClick()
         Assert.Equal("TEST RENT", Row("91020001")("acctdesc"))
+    End Sub
+
+    <Fact>
+    Public Sub Job5_LookupFillsTheHeadOrKeepsIt()
+        Dim frm = Open("**NEW**")
+        frm.ctrlcode.Text = "9101"
+        Answering(AddressOf frm.h_ctrlcode.PerformClick, Sub(f) Press(f, Keys.Escape), "HelpShow")
+        Assert.Equal("9101", frm.ctrlcode.Text)
+        Answering(Sub() Press(frm.ctrlcode, Keys.F2),
+                  Sub(f)
+                      Dim lst As ListView = f.Controls(0)
+                      Assert.Null(lst.FindItemWithText("9103"))
+                      lst.FindItemWithText("9102").Selected = True
+                      lst.Focus()
+                      SendKeys.Send("{ENTER}")
+                  End Sub, "HelpShow")
+        Assert.Equal("9102", frm.ctrlcode.Text)
+        Assert.Equal("TEST EXPENSES", frm.ctrldesc.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Job6_TypedHeadIsCheckedOnLeaving()
+        Dim frm = Open("**NEW**")
+        frm.ctrlcode.Focus()
+        frm.ctrlcode.Text = "9102"
+        frm.acctdesc.Focus()
+        Assert.Equal("TEST EXPENSES", frm.ctrldesc.Text)
+        frm.ctrlcode.Focus()
+        frm.ctrlcode.Text = "9103"
+        Assert.Equal("Invalid Code, Please re-enter correct one!", Answering(Sub() frm.acctdesc.Focus()))
+        Assert.Equal("", frm.ctrldesc.Text)
     End Sub
 
     <Fact>
