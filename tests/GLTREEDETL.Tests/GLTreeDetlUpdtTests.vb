@@ -101,6 +101,7 @@ Public Class GLTreeDetlUpdtTests
         Dim frm = Open("91010001")
         Assert.True(frm.isCancel.Visible)
         Assert.True(frm.islocked.Visible)
+        Assert.False(frm.cmdEdt.Enabled)
     End Sub
 
     <Fact>
