@@ -181,6 +181,8 @@ Public Class GLTreeDetlUpdt
                     updtdate.Text = IIf(IsDBNull(dv.Rows(0)("updtdate")), "", dv.Rows(0)("updtdate"))
                     cancuser.Text = IIf(IsDBNull(dv.Rows(0)("cancuser")), "", dv.Rows(0)("cancuser"))
                     cancdate.Text = IIf(IsDBNull(dv.Rows(0)("cancdate")), "", dv.Rows(0)("cancdate"))
+                    inactuser.Text = IIf(IsDBNull(dv.Rows(0)("inactuser")), "", dv.Rows(0)("inactuser"))
+                    inactdate.Text = IIf(IsDBNull(dv.Rows(0)("inactdate")), "", dv.Rows(0)("inactdate"))
 
                     acctdesc.Text = IIf(IsDBNull(dv.Rows(0)("acctdesc")), "", dv.Rows(0)("acctdesc"))
                     oldCode = acctcode.Text

@@ -225,6 +225,12 @@ Public Class GLTreeDetlUpdtTests
         Assert.Equal("1|ADMIN|" & stamp, String.Join("|", r("inactive"), r("inactuser"), r("inactdate")))
         frm = Open("91010001")
         Assert.True(frm.Inactive.Checked)
+        Assert.Equal("ADMIN|" & stamp, frm.inactuser.Text & "|" & frm.inactdate.Text)
+        frm.cmdEdt.PerformClick()
+        frm.cmdSav.PerformClick()
+        r = Row("91010001")
+        Assert.Equal("1|ADMIN|" & stamp, String.Join("|", r("inactive"), r("inactuser"), r("inactdate")))
+        frm = Open("91010001")
         frm.cmdEdt.PerformClick()
         frm.Inactive.Checked = False
         frm.cmdSav.PerformClick()
