@@ -368,7 +368,7 @@ Public Class GLTreeDetlUpdt
             End If
 
             sFindAcctCode = acctcode.Text
-            mQuery = "acctcode='" & Replace(Trim(acctcode.Text), "'", "''") & "' "
+            mQuery = "brancode=" & Val(brancode.Text) & " and acctcode='" & Replace(Trim(acctcode.Text), "'", "''") & "' "
             If check_tranexist(dsnCompType, dsnCompStr, "glaccts", mQuery) = True Then
             Else
                 mQuery = "Insert Into glaccts(brancode,acctcode,iscancel,cancuser,cancdate,entruser,entrdate) "

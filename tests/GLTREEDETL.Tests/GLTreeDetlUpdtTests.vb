@@ -169,6 +169,14 @@ Public Class GLTreeDetlUpdtTests
         Assert.Equal("TEST SAFE **NEW**|9101|021-9|ASSETS|OTHERS|ADMIN", String.Join("|", r("acctdesc"), r("ctrlcode"), r("telno"), r("acctgroup"), r("accttype"), r("entruser")))
         Assert.StartsWith(Format(Now, "yyyyMMdd"), r("entrdate"))
         Assert.Equal("TEST SAFE ", Row("91010003")("acctdesc"))
+        'a code given that only another branch holds is added to this branch
+        Sql("insert into glaccts(brancode,acctcode,acctdesc,ctrlcode) values (8,'91010009','OTHER BRANCH','9101')")
+        Dim given = Open("91010009")
+        given.ctrlcode.Text = "9101"
+        given.acctdesc.Text = "TEST TILL"
+        given.cmdSav.PerformClick()
+        Assert.True(Pump(Function() given.IsDisposed))
+        Assert.Equal("TEST TILL", Row("91010009")("acctdesc"))
     End Sub
 
     <Fact>
