@@ -1,4 +1,4 @@
-'The jobs of the account form, run through the form as the start opens it, against the MariaDB of App.config.
+'What the account form does, run through the form as the start opens it, against the MariaDB of App.config.
 'Branch 9 and the heads of account 91xx belong to the tests and are laid anew before each test.
 Public Class GLTreeDetlUpdtTests
     Implements IDisposable
@@ -76,7 +76,7 @@ Public Class GLTreeDetlUpdtTests
     End Function
 
     <Fact>
-    Public Sub Job1And2_OpensExistingAccountWithItsFields()
+    Public Sub OpensExistingAccountWithItsFields()
         Dim frm = Open("91010001")
         Assert.Equal("Chart of Accounts @ DEMO COMPANY (ADMIN) Rel.2026.12", frm.Text)
         Assert.Equal("9101", frm.ctrlcode.Text)
@@ -95,7 +95,7 @@ Public Class GLTreeDetlUpdtTests
     End Sub
 
     <Fact>
-    Public Sub Job2_AccessStringAndCancelledFlag()
+    Public Sub AccessStringAndCancelledFlag()
         Assert.False(Open("91010001", "1011").cmdEdt.Enabled)
         Sql("update glaccts set iscancel=1,islocked=1 where brancode=9")
         Dim frm = Open("91010001")
@@ -105,7 +105,7 @@ Public Class GLTreeDetlUpdtTests
     End Sub
 
     <Fact>
-    Public Sub Job4_NewOpensInAddMode()
+    Public Sub NewOpensInAddMode()
         Dim frm = Open("**NEW**")
         Assert.Equal("ASSETS", frm.acctgroup.Text)
         Assert.Equal("OTHERS", frm.accttype.Text)
@@ -116,7 +116,7 @@ Public Class GLTreeDetlUpdtTests
     End Sub
 
     <Fact>
-    Public Sub Job3_EditAndSave()
+    Public Sub EditAndSave()
         Dim frm = Open("91010001")
         frm.cmdEdt.PerformClick()
         Assert.True(frm.ctrlcode.ReadOnly)
@@ -131,7 +131,7 @@ Public Class GLTreeDetlUpdtTests
     End Sub
 
     <Fact>
-    Public Sub Job3_SaveRefusesEmptyOrDuplicateName()
+    Public Sub SaveRefusesEmptyOrDuplicateName()
         Sql("insert into glaccts(brancode,acctcode,acctdesc,ctrlcode) values (9,'91010002','TEST BANK','9101')")
         Dim frm = Open("91010001")
         frm.cmdEdt.PerformClick()
@@ -144,7 +144,7 @@ Public Class GLTreeDetlUpdtTests
     End Sub
 
     <Fact>
-    Public Sub Job3_UndoAndCloseLeaveTheRow()
+    Public Sub UndoAndCloseLeaveTheRow()
         For Each button As Func(Of GLTreeDetlUpdt, ToolStripItem) In {Function(f As GLTreeDetlUpdt) f.cmdRev, Function(f As GLTreeDetlUpdt) f.cmdExt}
             Dim frm = Open("91010001")
             frm.cmdEdt.PerformClick()
@@ -156,7 +156,7 @@ Public Class GLTreeDetlUpdtTests
     End Sub
 
     <Fact>
-    Public Sub Job4_AddGivesTheNextCodeUnderTheHead()
+    Public Sub AddGivesTheNextCodeUnderTheHead()
         For Each acct In {"**NEW**", ""}
             Dim frm = Open(acct)
             frm.ctrlcode.Text = "9101"
@@ -180,7 +180,7 @@ Public Class GLTreeDetlUpdtTests
     End Sub
 
     <Fact>
-    Public Sub Job4_SaveWithoutHeadWarnsAndTheHeadGivenThenSetsTheCode()
+    Public Sub SaveWithoutHeadWarnsAndTheHeadGivenThenSetsTheCode()
         Dim frm = Open("**NEW**")
         frm.acctdesc.Text = "TEST RENT"
         Assert.Equal("Head of Account Not properly entered!", Answering(AddressOf frm.cmdSav.PerformClick))
@@ -191,7 +191,7 @@ Public Class GLTreeDetlUpdtTests
     End Sub
 
     <Fact>
-    Public Sub Job5_LookupFillsTheHeadOrKeepsIt()
+    Public Sub LookupFillsTheHeadOrKeepsIt()
         Dim frm = Open("**NEW**")
         frm.ctrlcode.Text = "9101"
         Answering(AddressOf frm.h_ctrlcode.PerformClick, Sub(f) Press(f, Keys.Escape), "HelpShow")
@@ -209,7 +209,7 @@ Public Class GLTreeDetlUpdtTests
     End Sub
 
     <Fact>
-    Public Sub Job6_TypedHeadIsCheckedOnLeaving()
+    Public Sub TypedHeadIsCheckedOnLeaving()
         Dim frm = Open("**NEW**")
         frm.ctrlcode.Focus()
         frm.ctrlcode.Text = "9102"
@@ -222,7 +222,7 @@ Public Class GLTreeDetlUpdtTests
     End Sub
 
     <Fact>
-    Public Sub Job7_InactiveStampsAndClears()
+    Public Sub InactiveStampsAndClears()
         Dim frm = Open("91010001")
         frm.cmdEdt.PerformClick()
         frm.Inactive.Checked = True
@@ -248,7 +248,7 @@ Public Class GLTreeDetlUpdtTests
     End Sub
 
     <Fact>
-    Public Sub Job8_EnterMovesToTheNextField()
+    Public Sub EnterMovesToTheNextField()
         'Enter goes through the form's ProcessCmdKey only in a message loop of its own, so the form runs modal here
         Dim frm As GLTreeDetlUpdt = StartForm({"9", "**NEW**"})
         forms.Add(frm)
@@ -272,7 +272,7 @@ Public Class GLTreeDetlUpdtTests
     End Sub
 
     <Fact>
-    Public Sub Job9_ListsHoldTheDefaultsAndSavedValues()
+    Public Sub ListsHoldTheDefaultsAndSavedValues()
         Sql("update glaccts set acctgroup='TEST GROUP',accttype='TEST TYPE' where brancode=9")
         Dim frm = Open("91010001")
         Assert.Equal("TEST GROUP", frm.acctgroup.Text)
