@@ -24,7 +24,7 @@ Public Class GLTreeDetlUpdt
         Dim keyValue As Integer = msg.WParam.ToInt32()
         Select Case keyValue
             Case Keys.Enter
-                Dim getcontrol = ActiveControl.GetType.Name.Trim.ToString.ToUpper
+                Dim getcontrol = ActiveControl.GetType.Name.ToUpper
                 Select Case True
                     Case getcontrol = "TextBox".ToUpper
                         SendKeys.Send("{tab}")
@@ -313,23 +313,23 @@ Public Class GLTreeDetlUpdt
         End If
         sIsErrors = 0
         If sIsErrors <= 0 And Len(Trim(ctrlcode.Text)) <= 0 Then
-            Dim dv As VariantType = MsgBox("Head of Account Not properly entered!", , "WARNING")
+            MsgBox("Head of Account Not properly entered!", , "WARNING")
             sIsErrors = sIsErrors + 1
         End If
         If sIsErrors <= 0 And (Len(Trim(acctcode.Text)) <= 0 Or Val(acctcode.Text) = 0) Then
-            Dim dv As VariantType = MsgBox("Code Not properly entered!", , "WARNING")
+            MsgBox("Code Not properly entered!", , "WARNING")
             sIsErrors = sIsErrors + 1
         End If
         If sIsErrors <= 0 And Len(Trim(acctdesc.Text)) <= 0 Then
-            Dim dv As VariantType = MsgBox("Descripton Not properly entered!", , "WARNING")
+            MsgBox("Descripton Not properly entered!", , "WARNING")
             sIsErrors = sIsErrors + 1
         End If
         If sIsErrors <= 0 And Len(Trim(acctgroup.Text)) <= 0 Then
-            Dim dv As VariantType = MsgBox("Invalid A/c Group entered!", , "WARNING")
+            MsgBox("Invalid A/c Group entered!", , "WARNING")
             sIsErrors = sIsErrors + 1
         End If
         If sIsErrors <= 0 And Len(Trim(accttype.Text)) <= 0 Then
-            Dim dv As VariantType = MsgBox("Invalid A/c Type entered!", , "WARNING")
+            MsgBox("Invalid A/c Type entered!", , "WARNING")
             sIsErrors = sIsErrors + 1
         End If
 
@@ -358,7 +358,7 @@ Public Class GLTreeDetlUpdt
             mQuery = "(iscancel is null or iscancel<=0) and brancode=" & Val(brancode.Text) & " "
             mQuery = mQuery & "and acctcode<>'" & Replace(Trim(acctcode.Text), "'", "''") & "' and acctdesc='" & Replace(Trim(acctdesc.Text), "'", "''") & "' "
             If check_tranexist(dsnCompType, dsnCompStr, "glaccts", mQuery) = True Then
-                Dim dv As VariantType = MsgBox("Account Description already exist with another Code, Please change the description!", , "WARNING")
+                MsgBox("Account Description already exist with another Code, Please change the description!", , "WARNING")
                 sIsErrors = sIsErrors + 1
             End If
 
@@ -383,8 +383,7 @@ Public Class GLTreeDetlUpdt
                     Exit Sub
                 End If
             End If
-            Dim ctrldetl As Integer = 0
-            ctrldetl = 2
+            Dim ctrldetl As Integer = 2
 
             mQuery = "Update glaccts Set "
             mQuery = mQuery & "acctdesc='" & Replace(acctdesc.Text, "'", "''") & "',"
