@@ -297,7 +297,7 @@ Public Class GLTreeDetlUpdt
     End Sub
     Private Sub cmdsav_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSav.Click
         If (Trim(acctcode.Text) = "**NEW**" Or Len(Trim(acctcode.Text)) <= 0) And Len(Trim(ctrlcode.Text)) > 0 Then
-            Dim oldCode As String = Trim(ctrlcode.Text) & "0000"
+            Dim newCode As String = Trim(ctrlcode.Text) & "0000"
 
             mQuery = "select max(acctcode) as acctcode from glaccts where ctrlcode='" & Replace(Trim(ctrlcode.Text), "'", "''") & "' "
             Dim du As DataTable = getdata(dsnCompType, dsnCompStr, mQuery)
@@ -305,11 +305,11 @@ Public Class GLTreeDetlUpdt
             Else
                 If IsDBNull(du.Rows(0)("acctcode")) Then
                 Else
-                    oldCode = Trim(du.Rows(0)("acctcode"))
+                    newCode = Trim(du.Rows(0)("acctcode"))
                 End If
             End If
-            oldCode = Format(Val(oldCode) + 1, StrDup(Len(oldCode), "0"))
-            acctcode.Text = oldCode
+            newCode = Format(Val(newCode) + 1, StrDup(Len(newCode), "0"))
+            acctcode.Text = newCode
         End If
         sIsErrors = 0
         If sIsErrors <= 0 And Len(Trim(ctrlcode.Text)) <= 0 Then
@@ -339,7 +339,7 @@ Public Class GLTreeDetlUpdt
         End If
         If sIsErrors <= 0 Then
             If Trim(acctcode.Text) = "**NEW**" Or Len(Trim(acctcode.Text)) <= 0 Then
-                Dim oldCoded As String = Trim(ctrlcode.Text) & "0000"
+                Dim newCode As String = Trim(ctrlcode.Text) & "0000"
 
                 mQuery = "select max(acctcode) as acctcode from glaccts where ctrlcode='" & Replace(Trim(ctrlcode.Text), "'", "''") & "' "
                 Dim du As DataTable = getdata(dsnCompType, dsnCompStr, mQuery)
@@ -347,11 +347,11 @@ Public Class GLTreeDetlUpdt
                 Else
                     If IsDBNull(du.Rows(0)("acctcode")) Then
                     Else
-                        oldCoded = Trim(du.Rows(0)("acctcode"))
+                        newCode = Trim(du.Rows(0)("acctcode"))
                     End If
                 End If
-                oldCoded = Format(Val(oldCoded) + 1, StrDup(Len(oldCoded), "0"))
-                acctcode.Text = oldCoded
+                newCode = Format(Val(newCode) + 1, StrDup(Len(newCode), "0"))
+                acctcode.Text = newCode
             End If
             'check double entry
             'check if the description already exists with another code
